@@ -1,0 +1,148 @@
+namespace PlatInterfaceLib
+{
+
+    using System;
+    using System.Collections;
+    using System.Runtime.InteropServices;
+    using System.Runtime.InteropServices.ComTypes;
+    
+    internal sealed partial class _IPlatInterActiveEvents_EventProvider : _IPlatInterActiveEvents_Event, IDisposable
+    {
+        private IConnectionPointContainer m_ConnectionPointContainer;
+        private ArrayList m_aEventSinkHelpers;
+        private IConnectionPoint m_ConnectionPoint;
+        /// <summary>
+        /// Looks up the connection point for the event interface by its IID and starts an empty
+        /// sink list. Add calls this lazily, both on first use and again after the last sink has
+        /// been removed.
+        /// </summary>
+        private void Init()
+        {
+            IConnectionPoint tmp;
+            Guid tmp2 = new Guid("3CBB2702-C936-4ED4-9E9B-D955F02F7E4F");
+            m_ConnectionPointContainer.FindConnectionPoint(ref tmp2, out tmp);
+            m_ConnectionPoint = tmp;
+            m_aEventSinkHelpers = new ArrayList();
+        }
+        public void add_OnInterfaceXMLResp(_IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler handler)
+        {
+            // Locking keeps the lazy Init, the Advise call and the list update together, so
+            // concurrent adds cannot create two connection points.
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                // Each handler gets its own sink and Advise cookie, so one handler can be
+                // unadvised without touching the others.
+                _IPlatInterActiveEvents_SinkHelper tmp = new _IPlatInterActiveEvents_SinkHelper();
+                int tmp0;
+                this.m_ConnectionPoint.Advise(tmp, out tmp0);
+                tmp.m_dwCookie = tmp0;
+                tmp.m_OnInterfaceXMLRespDelegate = handler;
+                this.m_aEventSinkHelpers.Add(tmp);
+            }
+        }
+        public void remove_OnInterfaceXMLResp(_IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler handler)
+        {
+            lock (this)
+            {
+                // A null list means nothing is subscribed, so removing is a no-op.
+                if (this.m_aEventSinkHelpers != null)
+                {
+                    // This count is taken before RemoveAt. A value above 1 means other sinks of
+                    // either event remain, so the connection point stays open.
+                    int tmp = this.m_aEventSinkHelpers.Count;
+                    int tmp2 = 0;
+                    if (0 < tmp)
+                    {
+                        do
+                        {
+                            _IPlatInterActiveEvents_SinkHelper tmp3 = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[tmp2];
+                            // Only the first matching sink is removed. If the handler was added
+                            // twice, one subscription stays.
+                            if ((tmp3.m_OnInterfaceXMLRespDelegate != null) && tmp3.m_OnInterfaceXMLRespDelegate.Equals(handler))
+                            {
+                                this.m_aEventSinkHelpers.RemoveAt(tmp2);
+                                this.m_ConnectionPoint.Unadvise(tmp3.m_dwCookie);
+                                if (tmp > 1)
+                                {
+                                    break;
+                                }
+                                // The last sink is gone, so the connection is released and both
+                                // fields are nulled. The next add then runs Init again.
+                                Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                                this.m_ConnectionPoint = null;
+                                this.m_aEventSinkHelpers = null;
+                                break;
+                            }
+                            tmp2++;
+                        }
+                        while (tmp2 < tmp);
+                    }
+                }
+            }
+        }
+        public void add_OnInterfaceDataResp(_IPlatInterActiveEvents_OnInterfaceDataRespEventHandler handler)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                _IPlatInterActiveEvents_SinkHelper tmp = new _IPlatInterActiveEvents_SinkHelper();
+                int tmp0;
+                this.m_ConnectionPoint.Advise(tmp, out tmp0);
+                tmp.m_dwCookie = tmp0;
+                tmp.m_OnInterfaceDataRespDelegate = handler;
+                this.m_aEventSinkHelpers.Add(tmp);
+            }
+        }
+        public void remove_OnInterfaceDataResp(_IPlatInterActiveEvents_OnInterfaceDataRespEventHandler handler)
+        {
+            lock (this)
+            {
+                if (this.m_aEventSinkHelpers != null)
+                {
+                    int tmp = this.m_aEventSinkHelpers.Count;
+                    int tmp2 = 0;
+                    if (0 < tmp)
+                    {
+                        do
+                        {
+                            _IPlatInterActiveEvents_SinkHelper tmp3 = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[tmp2];
+                            if ((tmp3.m_OnInterfaceDataRespDelegate != null) && tmp3.m_OnInterfaceDataRespDelegate.Equals(handler))
+                            {
+                                this.m_aEventSinkHelpers.RemoveAt(tmp2);
+                                this.m_ConnectionPoint.Unadvise(tmp3.m_dwCookie);
+                                if (tmp > 1)
+                                {
+                                    break;
+                                }
+                                Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                                this.m_ConnectionPoint = null;
+                                this.m_aEventSinkHelpers = null;
+                                break;
+                            }
+                            tmp2++;
+                        }
+                        while (tmp2 < tmp);
+                    }
+                }
+            }
+        }
+        public _IPlatInterActiveEvents_EventProvider(object container)
+        {
+            // Throws InvalidCastException if the object does not implement
+            // IConnectionPointContainer.
+            m_ConnectionPointContainer = (IConnectionPointContainer)container;
+        }
+        public void Dispose()
+        {
+            Finalize();
+            GC.SuppressFinalize(this);
+        }
+    }
+}
