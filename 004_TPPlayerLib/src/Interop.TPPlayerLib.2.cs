@@ -17,7 +17,7 @@ namespace TPPlayerLib
             m_ConnectionPoint = (global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
             m_aEventSinkHelpers = new global::System.Collections.ArrayList();
         }
-        public virtual event _ITPPlayerAtlEvents_OnMouseEventEventHandler OnMouseEvent
+        public event _ITPPlayerAtlEvents_OnMouseEventEventHandler OnMouseEvent
         {
             add
             {
@@ -89,7 +89,7 @@ namespace TPPlayerLib
                 }
             }
         }
-        public virtual event _ITPPlayerAtlEvents_OnEventEventHandler OnEvent
+        public event _ITPPlayerAtlEvents_OnEventEventHandler OnEvent
         {
             add
             {
@@ -154,6 +154,30 @@ namespace TPPlayerLib
         {
             Finalize();
             System.GC.SuppressFinalize(this);
+        }
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. A failure
+        /// here is swallowed, so that Dispose never throws.
+        /// </summary>
+        public void Finalize()
+        {
+            global::System.Threading.Monitor.Enter(this);
+            try
+            {
+                if (m_ConnectionPoint != null)
+                {
+                    foreach (_ITPPlayerAtlEvents_SinkHelper sinkHelper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception)
+            {
+            }
+            finally
+            {
+                global::System.Threading.Monitor.Exit(this);
+            }
         }
     }
 }

@@ -114,6 +114,36 @@ namespace TPPlayerLib
 		[DispId(18)]
 		public extern virtual int SetFocus(int isFocus);
 
+		[DispId(19)]
+		public extern virtual int AudioIsOn
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(19)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(19)]
+			set;
+		}
+
+		[DispId(20)]
+		public extern virtual int VideoIsOn
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(20)]
+			get;
+		}
+
+		[DispId(21)]
+		public extern virtual int isOnFocus
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(21)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(21)]
+			set;
+		}
+
 		[DispId(22)]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		public extern virtual int SetVolume(int value);
@@ -175,6 +205,14 @@ namespace TPPlayerLib
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		public extern virtual int StopRecord();
 
+		[DispId(35)]
+		public extern virtual int IsRecording
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(35)]
+			get;
+		}
+
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(36)]
 		[return: MarshalAs(UnmanagedType.BStr)]
@@ -205,6 +243,16 @@ namespace TPPlayerLib
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[return: MarshalAs(UnmanagedType.BStr)]
 		public extern virtual string GetMacAddr();
+
+		/// <summary>
+		/// The control's two events. Adding or removing a handler goes, through the runtime, to
+		/// _ITPPlayerAtlEvents_EventProvider, which advises one sink per handler.
+		/// </summary>
+		[method: MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+		public extern virtual event _ITPPlayerAtlEvents_OnMouseEventEventHandler OnMouseEvent;
+
+		[method: MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+		public extern virtual event _ITPPlayerAtlEvents_OnEventEventHandler OnEvent;
 	}
 
 	/// <summary>
@@ -394,6 +442,36 @@ namespace TPPlayerLib
 		[DispId(18)]
 		int SetFocus(int isFocus);
 
+		[DispId(19)]
+		int AudioIsOn
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(19)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(19)]
+			set;
+		}
+
+		[DispId(20)]
+		int VideoIsOn
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(20)]
+			get;
+		}
+
+		[DispId(21)]
+		int isOnFocus
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(21)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(21)]
+			set;
+		}
+
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(22)]
 		int SetVolume(int value);
@@ -451,6 +529,14 @@ namespace TPPlayerLib
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		int StopRecord();
 
+		[DispId(35)]
+		int IsRecording
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[DispId(35)]
+			get;
+		}
+
 		[DispId(36)]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[return: MarshalAs(UnmanagedType.BStr)]
@@ -481,5 +567,30 @@ namespace TPPlayerLib
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[return: MarshalAs(UnmanagedType.BStr)]
 		string GetMacAddr();
+	}
+
+	/// <summary>
+	/// The coclass interface: it carries ITPPlayerAtl's Guid, and CoClass makes New on it create
+	/// TPPlayerAtlClass, so callers get the methods and the events through one type.
+	/// </summary>
+	[ComImport]
+	[Guid("6B18DB50-D78A-4500-9EFB-4BDBAAF06D88")]
+	[CoClass(typeof(TPPlayerAtlClass))]
+	public interface TPPlayerAtl : ITPPlayerAtl, _ITPPlayerAtlEvents_Event
+	{
+	}
+
+	/// <summary>
+	/// Managed events of _ITPPlayerAtlEvents. ComEventInterface sends every add and remove on the
+	/// COM object to the event provider, which connects a sink for each handler.
+	/// </summary>
+	[ComEventInterface(typeof(_ITPPlayerAtlEvents), typeof(_ITPPlayerAtlEvents_EventProvider))]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
+	[ComVisible(false)]
+	public interface _ITPPlayerAtlEvents_Event
+	{
+		event _ITPPlayerAtlEvents_OnMouseEventEventHandler OnMouseEvent;
+
+		event _ITPPlayerAtlEvents_OnEventEventHandler OnEvent;
 	}
 }

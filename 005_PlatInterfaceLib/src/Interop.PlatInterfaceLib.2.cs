@@ -720,5 +720,15 @@ namespace PlatInterfaceLib
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispIdAttribute(220)]
         public extern virtual int GetRecordCount([global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string strDomainId, [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string strTableName, [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string strFilter);
+
+        /// <summary>
+        /// The control's two events. Adding or removing a handler goes, through the runtime, to
+        /// _IPlatInterActiveEvents_EventProvider, which advises one sink per handler.
+        /// </summary>
+        [method: global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public extern virtual event global::PlatInterfaceLib._IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler OnInterfaceXMLResp;
+
+        [method: global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public extern virtual event global::PlatInterfaceLib._IPlatInterActiveEvents_OnInterfaceDataRespEventHandler OnInterfaceDataResp;
     }
 }

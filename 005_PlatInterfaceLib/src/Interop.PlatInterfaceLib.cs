@@ -133,6 +133,20 @@ namespace PlatInterfaceLib
                 }
             }
         }
+        /// <summary>
+        /// The interface's events are joined to the add_ and remove_ methods above, which do the
+        /// work.
+        /// </summary>
+        event _IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler _IPlatInterActiveEvents_Event.OnInterfaceXMLResp
+        {
+            add { this.add_OnInterfaceXMLResp(value); }
+            remove { this.remove_OnInterfaceXMLResp(value); }
+        }
+        event _IPlatInterActiveEvents_OnInterfaceDataRespEventHandler _IPlatInterActiveEvents_Event.OnInterfaceDataResp
+        {
+            add { this.add_OnInterfaceDataResp(value); }
+            remove { this.remove_OnInterfaceDataResp(value); }
+        }
         public _IPlatInterActiveEvents_EventProvider(object container)
         {
             // Throws InvalidCastException if the object does not implement
@@ -143,6 +157,30 @@ namespace PlatInterfaceLib
         {
             Finalize();
             GC.SuppressFinalize(this);
+        }
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. A failure
+        /// here is swallowed, so that Dispose never throws.
+        /// </summary>
+        public void Finalize()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (this.m_ConnectionPoint != null)
+                    {
+                        foreach (_IPlatInterActiveEvents_SinkHelper tmp in this.m_aEventSinkHelpers)
+                        {
+                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                        }
+                        Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    }
+                }
+                catch (Exception)
+                {
+                }
+            }
         }
     }
 }
