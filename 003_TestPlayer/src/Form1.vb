@@ -30,6 +30,7 @@ Public Class Form1
                 Dim tmp As String
                 tmp = ex.Message
                 Dim ret As Integer = 0
+                Exit Sub
             End Try
             ' Moves onto the first element; every attribute below is read from that element.
             xmlReader.Read()
