@@ -18,10 +18,8 @@ namespace PlatInterfaceLib
         /// </summary>
         private void Init()
         {
-            IConnectionPoint tmp;
-            Guid tmp2 = new Guid("3CBB2702-C936-4ED4-9E9B-D955F02F7E4F");
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmp2, out tmp);
-            m_ConnectionPoint = tmp;
+            Guid iid = new Guid("3CBB2702-C936-4ED4-9E9B-D955F02F7E4F");
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new ArrayList();
         }
         public void add_OnInterfaceXMLResp(_IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler handler)
@@ -36,12 +34,12 @@ namespace PlatInterfaceLib
                 }
                 // Each handler gets its own sink and Advise cookie, so one handler can be
                 // unadvised without touching the others.
-                _IPlatInterActiveEvents_SinkHelper tmp = new _IPlatInterActiveEvents_SinkHelper();
-                int tmp0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp0);
-                tmp.m_dwCookie = tmp0;
-                tmp.m_OnInterfaceXMLRespDelegate = handler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                _IPlatInterActiveEvents_SinkHelper sinkHelper = new _IPlatInterActiveEvents_SinkHelper();
+                int cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnInterfaceXMLRespDelegate = handler;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
         public void remove_OnInterfaceXMLResp(_IPlatInterActiveEvents_OnInterfaceXMLRespEventHandler handler)
@@ -53,20 +51,20 @@ namespace PlatInterfaceLib
                 {
                     // This count is taken before RemoveAt. A value above 1 means other sinks of
                     // either event remain, so the connection point stays open.
-                    int tmp = this.m_aEventSinkHelpers.Count;
-                    int tmp2 = 0;
-                    if (0 < tmp)
+                    int count = this.m_aEventSinkHelpers.Count;
+                    int index = 0;
+                    if (0 < count)
                     {
                         do
                         {
-                            _IPlatInterActiveEvents_SinkHelper tmp3 = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[tmp2];
+                            _IPlatInterActiveEvents_SinkHelper sinkHelper = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[index];
                             // Only the first matching sink is removed. If the handler was added
                             // twice, one subscription stays.
-                            if ((tmp3.m_OnInterfaceXMLRespDelegate != null) && tmp3.m_OnInterfaceXMLRespDelegate.Equals(handler))
+                            if ((sinkHelper.m_OnInterfaceXMLRespDelegate != null) && sinkHelper.m_OnInterfaceXMLRespDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(tmp2);
-                                this.m_ConnectionPoint.Unadvise(tmp3.m_dwCookie);
-                                if (tmp > 1)
+                                this.m_aEventSinkHelpers.RemoveAt(index);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if (count > 1)
                                 {
                                     break;
                                 }
@@ -77,9 +75,9 @@ namespace PlatInterfaceLib
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            tmp2++;
+                            index++;
                         }
-                        while (tmp2 < tmp);
+                        while (index < count);
                     }
                 }
             }
@@ -92,12 +90,12 @@ namespace PlatInterfaceLib
                 {
                     this.Init();
                 }
-                _IPlatInterActiveEvents_SinkHelper tmp = new _IPlatInterActiveEvents_SinkHelper();
-                int tmp0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp0);
-                tmp.m_dwCookie = tmp0;
-                tmp.m_OnInterfaceDataRespDelegate = handler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                _IPlatInterActiveEvents_SinkHelper sinkHelper = new _IPlatInterActiveEvents_SinkHelper();
+                int cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnInterfaceDataRespDelegate = handler;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
         public void remove_OnInterfaceDataResp(_IPlatInterActiveEvents_OnInterfaceDataRespEventHandler handler)
@@ -106,18 +104,18 @@ namespace PlatInterfaceLib
             {
                 if (this.m_aEventSinkHelpers != null)
                 {
-                    int tmp = this.m_aEventSinkHelpers.Count;
-                    int tmp2 = 0;
-                    if (0 < tmp)
+                    int count = this.m_aEventSinkHelpers.Count;
+                    int index = 0;
+                    if (0 < count)
                     {
                         do
                         {
-                            _IPlatInterActiveEvents_SinkHelper tmp3 = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[tmp2];
-                            if ((tmp3.m_OnInterfaceDataRespDelegate != null) && tmp3.m_OnInterfaceDataRespDelegate.Equals(handler))
+                            _IPlatInterActiveEvents_SinkHelper sinkHelper = (_IPlatInterActiveEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if ((sinkHelper.m_OnInterfaceDataRespDelegate != null) && sinkHelper.m_OnInterfaceDataRespDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(tmp2);
-                                this.m_ConnectionPoint.Unadvise(tmp3.m_dwCookie);
-                                if (tmp > 1)
+                                this.m_aEventSinkHelpers.RemoveAt(index);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if (count > 1)
                                 {
                                     break;
                                 }
@@ -126,9 +124,9 @@ namespace PlatInterfaceLib
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            tmp2++;
+                            index++;
                         }
-                        while (tmp2 < tmp);
+                        while (index < count);
                     }
                 }
             }
@@ -170,9 +168,9 @@ namespace PlatInterfaceLib
                 {
                     if (this.m_ConnectionPoint != null)
                     {
-                        foreach (_IPlatInterActiveEvents_SinkHelper tmp in this.m_aEventSinkHelpers)
+                        foreach (_IPlatInterActiveEvents_SinkHelper sinkHelper in this.m_aEventSinkHelpers)
                         {
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                         }
                         Marshal.ReleaseComObject(this.m_ConnectionPoint);
                     }
