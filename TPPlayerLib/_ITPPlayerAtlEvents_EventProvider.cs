@@ -11,10 +11,8 @@ namespace TPPlayerLib
         /// </summary>
         private void Init()
         {
-            global::System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP;
-            System.Guid g = new System.Guid(new byte[] { 47, 162, 0, 190, 172, 109, 115, 66, 174, 134, 154, 171, 199, 0, 111, 136 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            m_ConnectionPoint = (global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+            System.Guid iid = new System.Guid(new byte[] { 47, 162, 0, 190, 172, 109, 115, 66, 174, 134, 154, 171, 199, 0, 111, 136 });
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new global::System.Collections.ArrayList();
         }
         public event _ITPPlayerAtlEvents_OnMouseEventEventHandler OnMouseEvent
