@@ -1,5 +1,4 @@
 Option Explicit On
-Imports System.IO
 Imports System.Xml
 Public Class Form1
 
@@ -20,16 +19,12 @@ Public Class Form1
     End Sub
 
     Private Sub LoginObj_OnInterfaceXMLResp(ByVal nCode As Integer, ByVal nDataLen As Integer, ByVal XmlData As String) Handles LoginObj.OnInterfaceXMLResp
-        Dim xmlStream As MemoryStream
         Dim xmlReader As XmlTextReader
         ' All other response codes are ignored.
         If nCode = 81 Then
             Try
                 xmlReader = New XmlTextReader(XmlData, XmlNodeType.Element, Nothing)
             Catch ex As Exception
-                Dim tmp As String
-                tmp = ex.Message
-                Dim ret As Integer = 0
                 Exit Sub
             End Try
             ' Moves onto the first element; every attribute below is read from that element.
@@ -59,17 +54,15 @@ Public Class Form1
             ' If any of these values is missing or fails to parse, SetVideoParameter is skipped,
             ' but Play below still runs.
             Try
-                Dim temp As Long
-                temp = Long.Parse(VSSCmdIP)
-                If temp < 0 Then
+                Dim ipValue As Long
+                ipValue = Long.Parse(VSSCmdIP)
+                If ipValue < 0 Then
                     ' A negative value is a signed 32-bit number; adding 2^32 keeps the same bits
                     ' as unsigned, so -1 becomes 4294967295 and CUInt does not overflow.
-                    temp = 4294967296 + temp
+                    ipValue = 4294967296 + ipValue
                 End If
-                AxTPPlayerAtl1.SetVideoParameter(0, UInteger.Parse(LocalPort), CUInt(temp), UInteger.Parse(MediaSendPort), UInteger.Parse(SrcInst))
+                AxTPPlayerAtl1.SetVideoParameter(0, UInteger.Parse(LocalPort), CUInt(ipValue), UInteger.Parse(MediaSendPort), UInteger.Parse(SrcInst))
             Catch ex As Exception
-                Dim tmp As String
-                tmp = ex.Message
             End Try
 
             AxTPPlayerAtl1.SetDrawBorder(0)
@@ -86,16 +79,16 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim res As Integer
+        Dim bindPort As Integer
         Try
             ' The player's bind port goes into the invite below; if it cannot be read, no invite
             ' is sent.
-            res = AxTPPlayerAtl1.GetBindPort()
+            bindPort = AxTPPlayerAtl1.GetBindPort()
         Catch ex As Exception
             MsgBox(ex.Message)
             Return
         End Try
 
-        LoginObj.InviteDeviceMonitor("86002S1287133910", 0, res, 0)
+        LoginObj.InviteDeviceMonitor("86002S1287133910", 0, bindPort, 0)
     End Sub
 End Class
